@@ -1,0 +1,55 @@
+Partial Class fMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents SaveParametersToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LoadParametersToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EndToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OptionsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TabControl As System.Windows.Forms.TabControl
+    Friend WithEvents TabPageMain As System.Windows.Forms.TabPage
+    Friend WithEvents TabPageACV As System.Windows.Forms.TabPage
+    Friend WithEvents TabPageAI As System.Windows.Forms.TabPage
+    Friend WithEvents TabPageAlarm As System.Windows.Forms.TabPage
+    Friend WithEvents TabPageDiag As System.Windows.Forms.TabPage
+    Friend WithEvents TabPageSchema As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents lblMC01 As System.Windows.Forms.Label
+    Friend WithEvents lblMC00 As System.Windows.Forms.Label
+    Friend WithEvents txtIn02 As System.Windows.Forms.TextBox
+    Friend WithEvents txtIn01 As System.Windows.Forms.TextBox
+    Friend WithEvents txtIn00 As System.Windows.Forms.TextBox
+    Friend WithEvents lblMC02 As System.Windows.Forms.Label
+    Friend WithEvents opt05 As System.Windows.Forms.RadioButton
+    Friend WithEvents opt04 As System.Windows.Forms.RadioButton
+    Friend WithEvents opt03 As System.Windows.Forms.RadioButton
+    Friend WithEvents opt02 As System.Windows.Forms.RadioButton
+    Friend WithEvents opt01 As System.Windows.Forms.RadioButton
+    Friend WithEvents opt00 As System.Windows.Forms.RadioButton
+    Friend WithEvents lblMC08 As System.Windows.Forms.Label
+    Friend WithEvents lblMC07 As System.Windows.Forms.Label
+    Friend WithEvents lblMC06 As System.Windows.Forms.Label
+    Friend WithEvents lblMC05 As System.Windows.Forms.Label
+    Friend WithEvents lblMC04 As System.Windows.Forms.Label
+    Friend WithEvents lblMC03 As System.Windows.Forms.Label
+    Friend WithEvents lblMC13 As System.Windows.Forms.Label
+    Friend WithEvents lblMC12 As System.Windows.Forms.Label
+    Friend WithEvents lblMC11 As System.Windows.Forms.Label
+    Friend WithEvents lblMC10 As System.Windows.Forms.Label
+    Friend WithEvents lblMC09 As System.Windows.Forms.Label
+    Friend WithEvents opt06 As System.Windows.Forms.RadioButton
+    Friend WithEvents opt07 As System.Windows.Forms.RadioButton
+    Friend WithEvents txtIn06 As System.Windows.Forms.TextBox
+    Friend WithEvents txtIn03 As System.Windows.Forms.TextBox
+    Friend WithEvents lblMC15 As System.Windows.Forms.Label
+    Friend WithEvents lblMC14 As System.Windows.Forms.Label
+    Friend WithEvents lblUnit00 As System.Windows.Forms.Label
+    Friend WithEvents lblUnit04 As System.Windows.Forms.Label
+    Friend WithEvents lblUnit01 As System.Windows.Forms.Label
+    Friend WithEvents lblUnit03 As System.Windows.Forms.Label
+    Friend WithEvents txtIn12 As System.Windows.Forms.TextBox
+    Friend WithEvents txtIn08 As System.Windows.Forms.TextBox
+    Friend WithEvents txtIn07 As System.Windows.Forms.TextBox
+    Friend WithEvents txtIn05 As System.Windows.Forms.TextBox
+End Class
