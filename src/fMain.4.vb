@@ -627,6 +627,8 @@ Partial Public Class fMain
         bStop = True
     End Sub
 
+    Delegate Sub SetCheckResponseCallback()
+
     Private Sub SetCheckResponse()
         ' verwendet um das MainForm Handle aufzurufen
         Dim d As New SetCheckResponseCallback(AddressOf CheckResponse)

@@ -670,4 +670,19 @@ Partial Public Class fMain
         End If
     End Sub
 
+    ''' <summary>
+    ''' Enables the terminal labels of the schema (DI1, DI2, DI3, DO1 .. DO5) by the same rules as
+    ''' DI2Enablen, DI3Enablen and opt_CheckedChanged.
+    ''' </summary>
+    Public Sub SetPicsAndLabels_Schema()
+        Label76.Enabled = True
+        Label77.Enabled = Not opt05.Checked And chk01.CheckState = CheckState.Checked
+        Label78.Enabled = chk03.CheckState = CheckState.Checked
+        Label79.Enabled = Not opt05.Checked
+        Label80.Enabled = True
+        Label81.Enabled = opt07.Checked
+        Label82.Enabled = opt07.Checked
+        Label83.Enabled = True
+    End Sub
+
 End Class

@@ -255,8 +255,8 @@ Partial Public Class fMain
     Dim sRXD As String
     ''' <summary>
     ''' SerialPort.Write(buffer, offset, count) throws ArgumentNullException for a Nothing buffer.
-    ''' It throws ArgumentException when offset plus count exceeds the buffer length. TXD must be
-    ''' sized to the frame before it is sent.
+    ''' It throws ArgumentException when offset plus count exceeds the buffer length. TXD is
+    ''' sized to the 6-byte request frame.
     ''' </summary>
-    Dim TXD() As Byte
+    Dim TXD(5) As Byte
 End Class
