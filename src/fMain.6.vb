@@ -453,4 +453,171 @@ Partial Public Class fMain
 #End Region
 
 
+#Region "Textbox part (output)"
+
+    ''' <summary>
+    ''' The reverse of txtIn_TextChanged, opt_CheckedChanged and chk_CheckStateChanged: a register
+    ''' that comes from the device, a file or Cancel is shown in the field, option button or check
+    ''' box the user reads. While pStart is True the user's field is the source, so nothing happens.
+    ''' txt00 and txt01 have no field.
+    ''' </summary>
+    Private Sub txt_TextChanged(sender As Object, e As EventArgs) Handles _
+        txt02.TextChanged, _
+        txt03.TextChanged, _
+        txt04.TextChanged, _
+        txt05.TextChanged, _
+        txt06.TextChanged, _
+        txt07.TextChanged, _
+        txt08.TextChanged, _
+        txt09.TextChanged, _
+        txt10.TextChanged, _
+        txt11.TextChanged, _
+        txt12.TextChanged, _
+        txt13.TextChanged, _
+        txt14.TextChanged, _
+        txt15.TextChanged, _
+        txt16.TextChanged, _
+        txt17.TextChanged, _
+        txt18.TextChanged, _
+        txt19.TextChanged, _
+        txt20.TextChanged, _
+        txt21.TextChanged, _
+        txt22.TextChanged, _
+        txt23.TextChanged, _
+        txt24.TextChanged, _
+        txt25.TextChanged, _
+        txt26.TextChanged, _
+        txt27.TextChanged, _
+        txt28.TextChanged, _
+        txt29.TextChanged, _
+        txt30.TextChanged, _
+        txt31.TextChanged, _
+        txt32.TextChanged, _
+        txt33.TextChanged, _
+        txt34.TextChanged, _
+        txt35.TextChanged, _
+        txt36.TextChanged, _
+        txt37.TextChanged, _
+        txt38.TextChanged, _
+        txt39.TextChanged, _
+        txt40.TextChanged, _
+        txt41.TextChanged, _
+        txt42.TextChanged, _
+        txt43.TextChanged, _
+        txt44.TextChanged, _
+        txt45.TextChanged, _
+        txt46.TextChanged, _
+        txt47.TextChanged, _
+        txt48.TextChanged, _
+        txt49.TextChanged, _
+        txt50.TextChanged, _
+        txt51.TextChanged, _
+        txt52.TextChanged, _
+        txt53.TextChanged, _
+        txt54.TextChanged, _
+        txt55.TextChanged, _
+        txt56.TextChanged, _
+        txt57.TextChanged, _
+        txt58.TextChanged, _
+        txt59.TextChanged
+
+        Dim TB As TextBox = DirectCast(sender, TextBox)
+        Dim n As Integer
+
+        If pStart Then Exit Sub
+
+        Select Case Convert.ToInt32(TB.Name.Substring(3, 2))
+            ' Eight two-character registers make one name; the padding spaces are trimmed.
+            Case 2 To 9 : txtIn00.Text = JoinRegisters(2)
+            Case 10 To 17 : txtIn01.Text = JoinRegisters(10)
+            Case 18 To 25 : txtIn02.Text = JoinRegisters(18)
+            Case 26
+                If TB.Text = "" Then Exit Sub
+                n = Convert.ToInt32(TB.Text)
+                opt00.Checked = TEST_BIT(n, 0)
+                opt01.Checked = TEST_BIT(n, 1)
+                opt02.Checked = TEST_BIT(n, 2)
+                opt03.Checked = TEST_BIT(n, 3)
+                opt04.Checked = TEST_BIT(n, 4)
+                opt05.Checked = TEST_BIT(n, 5)
+                opt06.Checked = TEST_BIT(n, 13)
+                opt07.Checked = TEST_BIT(n, 14)
+                opt12.Checked = TEST_BIT(n, 10)
+                opt13.Checked = Not opt12.Checked
+                opt14.Checked = TEST_BIT(n, 11)
+                opt15.Checked = Not opt14.Checked
+                chk13.Checked = TEST_BIT(n, 12)
+            Case 48
+                If TB.Text = "" Then Exit Sub
+                n = Convert.ToInt32(TB.Text)
+                opt08.Checked = TEST_BIT(n, 12)
+                opt09.Checked = Not opt08.Checked
+                opt10.Checked = TEST_BIT(n, 9)
+                opt11.Checked = Not opt10.Checked
+                chk01.Checked = TEST_BIT(n, 11)
+                chk02.Checked = TEST_BIT(n, 13)
+                chk03.Checked = TEST_BIT(n, 8)
+                chk04.Checked = TEST_BIT(n, 10)
+                chk05.Checked = TEST_BIT(n, 4)
+                chk06.Checked = TEST_BIT(n, 5)
+                chk07.Checked = TEST_BIT(n, 6)
+                chk08.Checked = TEST_BIT(n, 7)
+                chk09.Checked = TEST_BIT(n, 0)
+                chk10.Checked = TEST_BIT(n, 1)
+                chk11.Checked = TEST_BIT(n, 2)
+                chk12.Checked = TEST_BIT(n, 3)
+            Case 27 : ShowRegister(TB, txtIn03, AddressOf convertToVolFlow)
+            Case 28 : ShowRegister(TB, txtIn04, AddressOf convertToPressure)
+            Case 29 : ShowRegister(TB, txtIn05, AddressOf convertToVelocity)
+            Case 30 : ShowRegister(TB, txtIn06, AddressOf convertToVolFlow)
+            Case 31 : ShowRegister(TB, txtIn07, AddressOf convertToPressure)
+            Case 32 : ShowRegister(TB, txtIn08, AddressOf convertToVelocity)
+            Case 33 : ShowRegister(TB, txtIn09, AddressOf convertToVolFlow)
+            Case 34 : ShowRegister(TB, txtIn10, AddressOf convertToPressure)
+            Case 35 : ShowRegister(TB, txtIn11, AddressOf convertToVelocity)
+            Case 36 : ShowRegister(TB, txtIn12, AddressOf convertToVolFlow)
+            Case 37 : ShowRegister(TB, txtIn13, AddressOf convertToPressure)
+            Case 38 : ShowRegister(TB, txtIn14, AddressOf convertToVelocity)
+            Case 39 : ShowRegister(TB, txtIn25, AddressOf convertToVolt)
+            Case 40 : ShowRegister(TB, txtIn24, AddressOf convertToVolt)
+            Case 41 : ShowRegister(TB, txtIn18, AddressOf convertToVolFlow)
+            Case 42 : ShowRegister(TB, txtIn19, AddressOf convertToPressure)
+            Case 43 : ShowRegister(TB, txtIn20, AddressOf convertToVelocity)
+            Case 44 : ShowRegister(TB, txtIn21, AddressOf convertToVolFlow)
+            Case 45 : ShowRegister(TB, txtIn22, AddressOf convertToPressure)
+            Case 46 : ShowRegister(TB, txtIn23, AddressOf convertToVelocity)
+            Case 47 : ShowRegister(TB, txtIn26, AddressOf convertToCValue)
+            Case 49 : ShowRegister(TB, txtIn29, Function(v) v)
+            Case 50 : ShowRegister(TB, txtIn30, Function(v) v)
+            Case 51 : ShowRegister(TB, txtIn31, Function(v) v)
+            Case 52 : ShowRegister(TB, txtIn32, Function(v) v)
+            Case 53 : ShowRegister(TB, txtIn33, Function(v) v)
+            Case 54 : ShowRegister(TB, txtIn34, Function(v) v)
+            Case 55 : ShowRegister(TB, txtIn35, Function(v) v)
+            Case 56 : ShowRegister(TB, txtIn36, Function(v) v)
+            Case 57 : ShowRegister(TB, txtIn28, Function(v) v)
+            Case 58 : ShowRegister(TB, txtIn27, Function(v) v)
+            Case 59 : ShowRegister(TB, txtIn42, Function(v) v)
+        End Select
+    End Sub
+
+    Private Function JoinRegisters(ByVal first As Integer) As String
+        Dim s As String = ""
+        For i As Integer = first To first + 7
+            s &= CType(TextBoxCollection(i), TextBox).Text
+        Next
+        Return s.TrimEnd()
+    End Function
+
+    ''' <summary>An empty register empties its field.</summary>
+    Private Sub ShowRegister(ByVal register As TextBox, ByVal field As TextBox, ByVal convert As Func(Of String, String))
+        If register.Text = "" Then
+            field.Text = ""
+        Else
+            field.Text = convert(register.Text)
+        End If
+    End Sub
+
+#End Region
+
 End Class
