@@ -546,7 +546,8 @@ Partial Public Class fMain
                 opt13.Checked = Not opt12.Checked
                 opt14.Checked = TEST_BIT(n, 11)
                 opt15.Checked = Not opt14.Checked
-                chk13.Checked = TEST_BIT(n, 12)
+                ' CheckState, not Checked: Mono raises CheckStateChanged only for CheckState.
+                chk13.CheckState = If(TEST_BIT(n, 12), CheckState.Checked, CheckState.Unchecked)
             Case 48
                 If TB.Text = "" Then Exit Sub
                 n = Convert.ToInt32(TB.Text)
@@ -554,18 +555,18 @@ Partial Public Class fMain
                 opt09.Checked = Not opt08.Checked
                 opt10.Checked = TEST_BIT(n, 9)
                 opt11.Checked = Not opt10.Checked
-                chk01.Checked = TEST_BIT(n, 11)
-                chk02.Checked = TEST_BIT(n, 13)
-                chk03.Checked = TEST_BIT(n, 8)
-                chk04.Checked = TEST_BIT(n, 10)
-                chk05.Checked = TEST_BIT(n, 4)
-                chk06.Checked = TEST_BIT(n, 5)
-                chk07.Checked = TEST_BIT(n, 6)
-                chk08.Checked = TEST_BIT(n, 7)
-                chk09.Checked = TEST_BIT(n, 0)
-                chk10.Checked = TEST_BIT(n, 1)
-                chk11.Checked = TEST_BIT(n, 2)
-                chk12.Checked = TEST_BIT(n, 3)
+                chk01.CheckState = If(TEST_BIT(n, 11), CheckState.Checked, CheckState.Unchecked)
+                chk02.CheckState = If(TEST_BIT(n, 13), CheckState.Checked, CheckState.Unchecked)
+                chk03.CheckState = If(TEST_BIT(n, 8), CheckState.Checked, CheckState.Unchecked)
+                chk04.CheckState = If(TEST_BIT(n, 10), CheckState.Checked, CheckState.Unchecked)
+                chk05.CheckState = If(TEST_BIT(n, 4), CheckState.Checked, CheckState.Unchecked)
+                chk06.CheckState = If(TEST_BIT(n, 5), CheckState.Checked, CheckState.Unchecked)
+                chk07.CheckState = If(TEST_BIT(n, 6), CheckState.Checked, CheckState.Unchecked)
+                chk08.CheckState = If(TEST_BIT(n, 7), CheckState.Checked, CheckState.Unchecked)
+                chk09.CheckState = If(TEST_BIT(n, 0), CheckState.Checked, CheckState.Unchecked)
+                chk10.CheckState = If(TEST_BIT(n, 1), CheckState.Checked, CheckState.Unchecked)
+                chk11.CheckState = If(TEST_BIT(n, 2), CheckState.Checked, CheckState.Unchecked)
+                chk12.CheckState = If(TEST_BIT(n, 3), CheckState.Checked, CheckState.Unchecked)
             Case 27 : ShowRegister(TB, txtIn03, AddressOf convertToVolFlow)
             Case 28 : ShowRegister(TB, txtIn04, AddressOf convertToPressure)
             Case 29 : ShowRegister(TB, txtIn05, AddressOf convertToVelocity)

@@ -57,7 +57,9 @@ Public Module MonoSerial
         Dim t As New Thread(
             Sub()
                 Try
-                    While port.IsOpen
+                    ' A port closed and opened again has a new stream and a new thread.
+                    Dim stream As IO.Stream = port.BaseStream
+                    While port.IsOpen AndAlso port.BaseStream Is stream
                         If port.BytesToRead >= Threshold(port).Value Then
                             raise.Invoke(port, {args})
                         Else

@@ -11,11 +11,12 @@ Imports HarmonyLib
 Public NotInheritable Class Harness
     Implements IDisposable
 
-    Public Const Link As String = "/tmp/ixnovia-test-tty"
+    Public Const Link As String = "/dev/ttyUSB91"
     Public Shared Ended As Boolean
     Public Shared ReadOnly Dialogs As New List(Of String)
     Private Shared Marshaller As Control
     Private Shared AnswerTimer As Windows.Forms.Timer
+    Private Shared ReadOnly Answers As New Queue(Of Tuple(Of String, Action(Of Form)))
 
     Public ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), "ixnovia-test")
     Public ReadOnly RegisterFile As String = Path.Combine(Folder, "registers.txt")
@@ -43,9 +44,10 @@ Public NotInheritable Class Harness
         Marshaller = c
     End Sub
 
+    ''' <summary>End is recorded, and nothing after it runs.</summary>
     Private Shared Function RecordEnd() As Boolean
         Ended = True
-        Return False
+        Throw New OperationCanceledException("End")
     End Function
 
     ''' <summary>A fresh settings folder and device files; the program's module state as at start.</summary>
@@ -62,6 +64,7 @@ Public NotInheritable Class Harness
         File.WriteAllLines(Path.Combine(AppData, "settings"), {"[MAIN]", "language=en", "comport=" & Link}.Concat(settings))
         Ended = False
         Dialogs.Clear()
+        OnUi(Sub() Answers.Clear())
         b_main.bDebug = False
         b_main.ID_1 = 128
         b_main.ID_2 = 129
@@ -94,7 +97,7 @@ Public NotInheritable Class Harness
         Dim until As Date = Date.Now.AddSeconds(seconds)
         While Not OnUi(condition)
             If Date.Now > until Then Throw New TimeoutException("condition not met")
-            Thread.Sleep(50)
+            Thread.Sleep(20)
         End While
     End Sub
 
@@ -107,27 +110,31 @@ Public NotInheritable Class Harness
 
     ''' <summary>
     ''' The next modal dialog (message box, fComPort, fAZ, file dialog) is answered by clicking the
-    ''' button with this text, after prepare has had the dialog.
+    ''' button with this text, after prepare has had the dialog; later calls answer the dialogs
+    ''' that follow.
     ''' </summary>
     Public Shared Sub Answer(ByVal button As String, Optional ByVal prepare As Action(Of Form) = Nothing)
         OnUi(Sub()
+                 Answers.Enqueue(Tuple.Create(button, prepare))
+                 If AnswerTimer IsNot Nothing Then Return
                  AnswerTimer = New Windows.Forms.Timer With {.Interval = 100}
-                 Dim t As Windows.Forms.Timer = AnswerTimer
-                 AddHandler t.Tick,
-                     Sub()
-                         For Each dialog As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                             If TypeOf dialog Is fMain OrElse Not dialog.Visible Then Continue For
-                             Dim b As Button = Buttons(dialog).FirstOrDefault(Function(x) x.Text.Replace("&", "") = button)
-                             If b Is Nothing Then Continue For
-                             t.Stop()
-                             Dialogs.Add(dialog.GetType().Name)
-                             If prepare IsNot Nothing Then prepare(dialog)
-                             b.PerformClick()
-                             Return
-                         Next
-                     End Sub
-                 t.Start()
+                 AddHandler AnswerTimer.Tick, AddressOf AnswerDialog
+                 AnswerTimer.Start()
              End Sub)
+    End Sub
+
+    Private Shared Sub AnswerDialog(sender As Object, e As EventArgs)
+        If Answers.Count = 0 Then Return
+        For Each dialog As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If TypeOf dialog Is fMain OrElse Not dialog.Visible Then Continue For
+            Dim b As Button = Buttons(dialog).FirstOrDefault(Function(x) x.Visible AndAlso x.Text.Replace("&", "") = Answers.Peek().Item1)
+            If b Is Nothing Then Continue For
+            Dim prepare As Action(Of Form) = Answers.Dequeue().Item2
+            Dialogs.Add(dialog.GetType().Name)
+            If prepare IsNot Nothing Then prepare(dialog)
+            b.PerformClick()
+            Return
+        Next
     End Sub
 
     Private Shared Function Buttons(ByVal c As Control) As IEnumerable(Of Button)
@@ -155,6 +162,12 @@ Public NotInheritable Class Harness
         Process.Start("kill", "-" & name & " " & Device.Id.ToString()).WaitForExit()
     End Sub
 
+    Public Sub SetRegister(ByVal i As Integer, ByVal value As String)
+        Dim lines As String() = File.ReadAllLines(RegisterFile)
+        lines(i) = value
+        File.WriteAllLines(RegisterFile, lines)
+    End Sub
+
     ''' <summary>Register i as the device stores it.</summary>
     Public Function Register(ByVal i As Integer) As String
         Return File.ReadAllLines(RegisterFile)(i)
@@ -167,7 +180,6 @@ Public NotInheritable Class Harness
     ''' <summary>Closes the window the way File > End does, and stops the device.</summary>
     Public Sub Dispose() Implements IDisposable.Dispose
         OnUi(Sub()
-                 AnswerTimer?.Stop()
                  Dim f As fMain = IxnoVia.My.MyProject.Forms.fMain
                  If Not f.IsDisposed Then f.Close()
                  If Not f.IsDisposed Then f.Dispose()

@@ -10,7 +10,7 @@ Public Class StartTests
             Assert.Equal(New Size(800, 677), Harness.OnUi(Function() f.Size))
             Assert.True(Harness.OnUi(Function() f.gbScanning.Visible AndAlso f.Controls.GetChildIndex(f.gbScanning) < f.Controls.GetChildIndex(f.TabControl)))
             Assert.True(Harness.OnUi(Function() f.TSMIVolumeFlowUnitmh.Checked AndAlso f.TSMILanguageEN.Checked))
-            Assert.Equal("/tmp/ixnovia-test-tty", Harness.OnUi(Function() f.SerialPort1.PortName))
+            Assert.Equal(Harness.Link, Harness.OnUi(Function() f.SerialPort1.PortName))
             ' 120 l/s from the device shows as 432 m³/h
             Harness.WaitFor(Function() f.txtIn03.Text = "432")
         End Using
