@@ -484,6 +484,8 @@ Partial Public Class fMain
         t_TimeOut.Enabled = False
 
         ' no response --> reset
+        ' With pStart False the emptied registers empty the user's fields too.
+        pStart = False
         tbc_enum = TextBoxCollection.GetEnumerator()
         ' The texts and Tags are cleared because Tag holds the last value read, which Cancel would
         ' otherwise restore from a lost connection.
@@ -493,7 +495,6 @@ Partial Public Class fMain
             tb.Text = ""
             tb.Tag = ""
         End While
-        pStart = False
 
         SetStatusText("timeout")
         cmdApply.Enabled = False

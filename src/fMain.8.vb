@@ -489,6 +489,9 @@ Partial Public Class fMain
         End Try
 
         'delete all user inputs 
+        ' Resetting pStart stops the option and check box handlers from parsing the now empty text
+        ' boxes until it is set again, and lets the emptied registers empty the user's fields.
+        pStart = False
         For Each txtBox In TextBoxCollection
             ' All register text boxes are emptied and their Tag reset, so no value from the
             ' previous device remains.
@@ -497,10 +500,8 @@ Partial Public Class fMain
             txtBox.Tag = ""
         Next
 
-        ' Resetting pStart stops the option and check box handlers from parsing the now empty text
-        ' boxes until it is set again. nActProgState 0 together with t_Interval restarts the
-        ' device communication from its first state.
-        pStart = False
+        ' nActProgState 0 together with t_Interval restarts the device communication from its first
+        ' state.
         nActProgState = 0
         t_Interval.Enabled = True
 

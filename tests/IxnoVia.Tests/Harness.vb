@@ -66,6 +66,8 @@ Public NotInheritable Class Harness
         Dialogs.Clear()
         OnUi(Sub() Answers.Clear())
         b_main.bDebug = False
+        b_main.mRed = 0
+        b_main.mRed1 = 0
         b_main.ID_1 = 128
         b_main.ID_2 = 129
     End Sub
