@@ -157,6 +157,7 @@ Public NotInheritable Class Harness
     Public Sub StopDevice()
         If Device IsNot Nothing AndAlso Not Device.HasExited Then Device.Kill()
         Device?.WaitForExit()
+        File.Delete(Link)
     End Sub
 
     ''' <summary>Pauses or resumes the device process.</summary>
