@@ -40,6 +40,18 @@ static char *read_all(const char *file) {
     return buf;
 }
 
+/* Splits off the next line, without its line end; NULL at the end of the text. */
+static char *next_line(char **rest) {
+    char *line = *rest, *end;
+    size_t n;
+    if (!line || !*line) return NULL;
+    end = strchr(line, '\n');
+    if (end) { *end = 0; *rest = end + 1; } else *rest = line + strlen(line);
+    n = strlen(line);
+    if (n && line[n - 1] == '\r') line[n - 1] = 0;
+    return line;
+}
+
 /* Is line (already trimmed) the header of section? */
 static int is_section(char *line, const char *section) {
     size_t n = strlen(line);
@@ -60,10 +72,10 @@ static char *key_value(char *line, const char *key) {
 
 int GetPrivateProfileStringA(const char *section, const char *key, const char *def,
                              char *buffer, int size, const char *file) {
-    char *text = read_all(file), *line, *save = NULL, *value = NULL;
+    char *text = read_all(file), *rest = text, *line, *value = NULL;
     int in_section = 0, bytes, chars = 0, i;
     if (text) {
-        for (line = strtok_r(text, "\r\n", &save); line; line = strtok_r(NULL, "\r\n", &save)) {
+        while ((line = next_line(&rest))) {
             char *t = trim(line);
             if (t[0] == '[') in_section = is_section(t, section);
             else if (in_section && (value = key_value(t, key))) break;
@@ -84,13 +96,13 @@ int GetPrivateProfileStringA(const char *section, const char *key, const char *d
 
 int WritePrivateProfileStringA(const char *section, const char *key, const char *value,
                                const char *file) {
-    char path[4096], *text = read_all(file), *line, *save = NULL;
+    char path[4096], *text = read_all(file), *rest = text, *line;
     int in_section = 0, found_section = 0, done = 0;
     FILE *f;
     unix_path(file, path, sizeof path);
     if (!(f = fopen(path, "wb"))) { free(text); return 0; }
     if (text) {
-        for (line = strtok_r(text, "\r\n", &save); line; line = strtok_r(NULL, "\r\n", &save)) {
+        while ((line = next_line(&rest))) {
             char copy[4096];
             snprintf(copy, sizeof copy, "%s", line);
             char *t = trim(copy);
