@@ -22,7 +22,7 @@ Public Module Device
 
     Private RegisterFile As String = "registers.txt"
     Private LiveFile As String = "live.txt"
-    Private Registers(Count - 1) As String
+    Private Registers As String()
     Private LastUser As Byte() = {128, 128}
 
     Sub Main(ByVal args As String())
@@ -71,7 +71,7 @@ Public Module Device
     End Function
 
     ''' <summary>The reply to one request, or Nothing for a request the device does not know.</summary>
-    Public Function Answer(ByVal rq As Byte(), ByVal product As Byte(), ByVal version As Byte()) As Byte()
+    Private Function Answer(ByVal rq As Byte(), ByVal product As Byte(), ByVal version As Byte()) As Byte()
         Dim cmd As Byte = rq(0), [sub] As Byte = rq(1)
         Select Case cmd
             Case 137
