@@ -197,6 +197,7 @@ Partial Public Class fMain
         ' check DPI setting
         g = Me.CreateGraphics()
         nDpiX = g.DpiX
+        g.Dispose()
 
         ' Only exactly 96 dpi is accepted. Any other value, for example 120, shows the message and
         ' ends the program.
@@ -538,6 +539,8 @@ Partial Public Class fMain
                 ' get threshold
                 nReadLen = SerialPort1.ReceivedBytesThreshold
                 nStillToRead = SerialPort1.ReceivedBytesThreshold - SerialPort1.BytesToRead
+                ' A reply that is not complete yet stays in the buffer until the next event.
+                If nStillToRead > 0 Then Exit Sub
                 ReDim RXD(nReadLen - 1)
                 ' read data
                 SerialPort1.Read(RXD, 0, nReadLen)
@@ -619,7 +622,12 @@ Partial Public Class fMain
         ' set read threshold
         SerialPort1.ReceivedBytesThreshold = nRThreshold
         ' start write
-        SerialPort1.Write(TXD, 0, 6)
+        ' A port that failed to open throws here. Nothing is sent, and the timeout below then shows
+        ' the scanning box.
+        Try
+            SerialPort1.Write(TXD, 0, 6)
+        Catch ex As Exception
+        End Try
         ' set Timeout and return
         t_TimeOut.Enabled = True
 

@@ -511,6 +511,8 @@ Partial Public Class fMain
         mRed1 = 0
         TextBox1.Text = ""
         t_Interval.Interval = 500
+        ' A write from Apply ends here, so its wait form goes as well.
+        If nActProgState = 4 Then f.Close()
 
 
         ' After a timeout the whole sequence restarts from the product-name request, so a
@@ -585,6 +587,7 @@ Partial Public Class fMain
                 Me.TopMost = True
                 MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Me.TopMost = False
+                bStart = False
                 Return
             End Try
 
@@ -599,6 +602,7 @@ Partial Public Class fMain
             SaveParametersToolStripMenuItem.Enabled = False
             LoadParametersToolStripMenuItem.Enabled = False
             t_Interval.Enabled = False
+            t_TimeOut.Enabled = False
         End If
     End Sub
 

@@ -227,7 +227,8 @@ Partial Public Class fMain
                 readBuffer = returnedString.ToString()
                 ' txt00 and txt01 are written on save but never loaded back.
                 If aTextBox.Name <> "txt00" And aTextBox.Name <> "txt01" Then
-                    retval = GetPrivateProfileString("CP", aTextBox.Name, "", readBuffer, readBuffer.Length, OFD.FileName)
+                    ' A key the file lacks keeps the field's value.
+                    retval = GetPrivateProfileString("CP", aTextBox.Name, "|" & aTextBox.Text & "|", readBuffer, readBuffer.Length, OFD.FileName)
                     readBuffer = readBuffer.Substring(0, retval)
                     readBuffer = readBuffer.Substring(1, readBuffer.Length - 2)
                     ' Only fields that change are updated, and txt_KeyPress is then called with
@@ -244,7 +245,10 @@ Partial Public Class fMain
 
             pStart = True
             Me.Cursor = Cursors.Default
-            SerialPort1.DiscardInBuffer()
+            Try
+                SerialPort1.DiscardInBuffer()
+            Catch ex As Exception
+            End Try
             t_Interval.Enabled = True
             ' Exit Sub skips the shared tail below, which is why the success path repeats the
             ' discard and the timer restart. Every GoTo Close_and_exit falls through to that tail.

@@ -443,6 +443,8 @@ Partial Public Class fMain
                             txt65.Text = tmpVal.ToString
                             txt_KeyPress(txt65, Nothing)
                     End Select
+                ' The device's version is shown only; no register takes it.
+                Case "txtIn43"
                 Case Else
                     ' Reached by any handled box without a Case above.
                     Stop

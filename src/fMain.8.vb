@@ -475,6 +475,7 @@ Partial Public Class fMain
             ' reopened below.
             SerialPort1.PortName = myComport
         End If
+        f.Dispose()
 
         'Open new Port and flush InBuffer and OutBuffer
         Try
@@ -485,7 +486,7 @@ Partial Public Class fMain
             SerialPort1.DiscardOutBuffer()
         Catch ex As Exception
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Debugger.Break()
+            If Debugger.IsAttached Then Debugger.Break()
         End Try
 
         'delete all user inputs 
@@ -581,7 +582,7 @@ Partial Public Class fMain
         End If
         If opt03.Checked Then
             Label45.Text = lblMC06.Text
-            Label74.Text = lblMC04.Text
+            Label74.Text = lblMC06.Text
             Label74.Visible = True
             Label75.Visible = True
             Label46.Text = lblMC06.Text

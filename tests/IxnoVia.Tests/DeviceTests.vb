@@ -17,6 +17,17 @@ Public Class DeviceTests
                     Assert.True(f.cmdAZ.Enabled AndAlso f.cmdServiceTimeReset.Enabled AndAlso f.SaveParametersToolStripMenuItem.Enabled)
                     Assert.Equal(250, f.t_Interval.Interval)
                 End Sub)
+            ' A reply shorter than the threshold stays in the buffer; it is not taken as complete.
+            Harness.WaitFor(Function()
+                                f.t_Interval.Enabled = False
+                                Return Not f.t_TimeOut.Enabled
+                            End Function)
+            Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
+            Harness.OnUi(Sub() GetType(fMain).GetMethod("Send6Bytes", flags).Invoke(f, New Object() {CByte(137), CByte(128), b_main.ID_1, b_main.ID_2, CByte(0), CByte(0), 20}))
+            Harness.WaitFor(Function() f.SerialPort1.BytesToRead = 4)
+            Dim chars As Object = Activator.CreateInstance(GetType(IO.Ports.SerialDataReceivedEventArgs), flags, Nothing, {IO.Ports.SerialData.Chars}, Nothing)
+            GetType(fMain).GetMethod("SerialPort1_DataReceived", flags).Invoke(f, {f.SerialPort1, chars})
+            Assert.Equal({3, 4}, {b_main.nActProgState, Harness.OnUi(Function() f.SerialPort1.BytesToRead)})
         End Using
     End Sub
 
@@ -143,10 +154,13 @@ Public Class DeviceTests
             h.StartDevice()
             Dim f As fMain = Harness.Connect()
             h.Signal("STOP")
+            Harness.OnUi(Sub() f.txtIn29.Text = "11")
+            Harness.OnUi(Sub() f.cmdApply.PerformClick())
             Harness.WaitFor(Function() f.tsslbl1.Text = "timeout")
             Harness.OnUi(
                 Sub()
                     Assert.True(f.gbScanning.Visible)
+                    Assert.False(Application.OpenForms.OfType(Of fWait)().Any())
                     Assert.Equal({"", "", ""}, {f.txt27.Text, f.txtIn03.Text, f.txtIn00.Text})
                     Assert.False(f.cmdAZ.Enabled OrElse f.cmdServiceTimeReset.Enabled)
                 End Sub)
@@ -160,9 +174,16 @@ Public Class DeviceTests
         Using h As New Harness()
             h.StartDevice()
             Dim f As fMain = Harness.Connect()
+            ' Stopped while a request waits for its reply: no timeout starts polling again.
+            h.Signal("STOP")
+            Thread.Sleep(300)
+            Harness.WaitFor(Function() f.t_TimeOut.Enabled)
             Harness.OnUi(Sub() f.cmdStart.PerformClick())
+            h.Signal("CONT")
             Assert.Equal("start", Harness.OnUi(Function() f.cmdStart.Text))
             Assert.False(Harness.OnUi(Function() f.SerialPort1.IsOpen OrElse f.t_Interval.Enabled))
+            Thread.Sleep(2500)
+            Assert.False(Harness.OnUi(Function() f.gbScanning.Visible OrElse f.t_Interval.Enabled OrElse f.t_TimeOut.Enabled))
             Harness.OnUi(Sub() f.txtIn41.Text = "")
             Harness.OnUi(Sub() f.cmdStart.PerformClick())
             Assert.Equal("stop", Harness.OnUi(Function() f.cmdStart.Text))
@@ -181,6 +202,19 @@ Public Class DeviceTests
             Assert.Equal({"", ""}, Harness.OnUi(Function() {f.txt27.Text, f.txtIn03.Text}))
             Assert.Equal(Harness.Link, h.Setting("comport"))
             Harness.WaitFor(Function() Not f.gbScanning.Visible AndAlso f.txtIn03.Text = "120")
+            ' The device is gone: its port no longer opens, the error shows, a file still loads,
+            ' and the program goes on scanning.
+            h.Signal("KILL")
+            Harness.Answer("OK", Sub(d) DirectCast(d, fComPort).ListBox1.SelectedItem = Harness.Link)
+            Harness.Answer("OK")
+            Harness.OnUi(Sub() f.ChangeComportToolStripMenuItem.PerformClick())
+            Assert.Equal({"fComPort", "fComPort", "MessageBoxForm"}, Harness.Dialogs)
+            Dim tmc As String = Path.Combine(h.Folder, "p.tmc")
+            File.WriteAllLines(tmc, {"[MAIN]", "ApplicationName=IxnoVia", "VB Version=1.0", "[CP]", "txt27=|150|"})
+            Harness.Answer("Open", FieldsTests.FileName(f.OFD, tmc))
+            Harness.OnUi(Sub() f.LoadParametersToolStripMenuItem.PerformClick())
+            Assert.Equal("150", Harness.OnUi(Function() f.txtIn03.Text))
+            Harness.WaitFor(Function() f.gbScanning.Visible)
         End Using
     End Sub
 

@@ -72,7 +72,7 @@ Public Class FieldsTests
     End Sub
 
     ''' <summary>Puts a path into the file dialog of SFD or OFD.</summary>
-    Private Shared Function FileName(ByVal dialog As FileDialog, ByVal path As String) As Action(Of Form)
+    Friend Shared Function FileName(ByVal dialog As FileDialog, ByVal path As String) As Action(Of Form)
         Return Sub(form) DirectCast(GetType(FileDialog).GetField("fileNameComboBox", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dialog), ComboBox).Text = path
     End Function
 
@@ -88,7 +88,8 @@ Public Class FieldsTests
             Dim saved As String() = File.ReadAllLines(tmc)
             Assert.Contains("ApplicationName=IxnoVia", saved)
             Assert.Contains("txt27=|120|", saved)
-            File.WriteAllLines(tmc, saved.Select(Function(l) If(l = "txt27=|120|", "txt27=|150|", l)))
+            ' A key the file lacks (txt30) keeps the register as it is.
+            File.WriteAllLines(tmc, saved.Where(Function(l) Not l.StartsWith("txt30=")).Select(Function(l) If(l = "txt27=|120|", "txt27=|150|", l)))
             Harness.Answer("Open", FileName(f.OFD, tmc))
             Harness.OnUi(Sub() f.LoadParametersToolStripMenuItem.PerformClick())
             Harness.OnUi(
