@@ -1,5 +1,10 @@
+Option Strict Off
 Option Explicit On
+Imports VB = Microsoft.VisualBasic
+Imports System
 Imports System.Threading
+Imports System.Timers
+Imports System.Windows.Forms
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class fMain
     Inherits System.Windows.Forms.Form
