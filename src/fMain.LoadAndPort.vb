@@ -280,7 +280,7 @@ Partial Public Class fMain
         QueryPerformanceFrequency(timerFreq)
 
         ' init vars
-        b_main.nActProgState = 0
+        b_main.nActProgState = ePSt.gerade_gestartet
         b_main.pStart = False
         ' TextBoxCollection must be filled before the Tag reset below and before any setTextBox
         ' call, since both index into it.

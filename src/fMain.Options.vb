@@ -503,7 +503,7 @@ Partial Public Class fMain
 
         ' nActProgState 0 together with t_Interval restarts the device communication from its first
         ' state.
-        nActProgState = 0
+        nActProgState = ePSt.gerade_gestartet
         t_Interval.Enabled = True
 
     End Sub

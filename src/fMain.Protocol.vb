@@ -73,16 +73,16 @@ Partial Public Class fMain
                 Select Case RXD(1)
 
                     Case 128 ' function zeroing
-                        nActProgState = 3
+                        nActProgState = ePSt.CPsReceived
                         TextBox1.Text = "zeroing"
 
                     Case 129 ' function service time
-                        nActProgState = 3
+                        nActProgState = ePSt.CPsReceived
                         TextBox1.Text = "servicetime"
 
                     ' End terminates the process at once, so nothing after the message box runs.
                     Case 255 ' clear eeprom
-                        nActProgState = 3
+                        nActProgState = ePSt.CPsReceived
                         TextBox1.Text = "clear eeprom"
                         Select Case slanguage
                             Case "de"
@@ -100,7 +100,7 @@ Partial Public Class fMain
                 Select Case RXD(1)
                     Case 128
 
-                        nActProgState = 1
+                        nActProgState = ePSt.ProgNameReceived
                         TextBox1.Text = sRXD
                         ' If bytes 2 and 3 merely echo the ID bytes that were sent, the answer did
                         ' not come from the device. The stored COM port is blanked in the settings
@@ -156,14 +156,14 @@ Partial Public Class fMain
 
                             End Select
                             Me.TopMost = False
-                            nActProgState = 0
+                            nActProgState = ePSt.gerade_gestartet
                             End
                         End If
 
 
                     Case 129
                         ' version
-                        nActProgState = 2
+                        nActProgState = ePSt.VersionReceived
                         TextBox1.Text = sRXD
 
                         ' i is still 0 in this branch, so this reads bytes 2 and 3 as major.minor.
@@ -199,7 +199,7 @@ Partial Public Class fMain
                     ' are big-endian integers and 2 to 25 are two-character strings. Index 65 ends
                     ' at byte 133, leaving bytes 134 and 135 for the last-user marker.
                     Case 130
-                        nActProgState = 3
+                        nActProgState = ePSt.CPsReceived
 
                         For i = 0 To 1
                             setTextBox(i, (RXD(i * 2 + 2) * 256 + RXD(i * 2 + 3)).ToString)
@@ -362,21 +362,21 @@ Partial Public Class fMain
         ' keeps at most one request outstanding at a time.
         Me.t_Interval.Enabled = False
         Select Case nActProgState
-            Case 0 ' read product name
+            Case ePSt.gerade_gestartet ' read product name
                 SetStatusText("scanning ...")
                 Send6Bytes(137, 128, ID_1, ID_2, 0, 0, 4)
-            Case 1 ' read version
+            Case ePSt.ProgNameReceived ' read version
                 SetStatusText("program name received")
                 Send6Bytes(137, 129, ID_1, ID_2, 0, 0, 4)
-            Case 2 ' read parameters
+            Case ePSt.VersionReceived ' read parameters
                 SetStatusText("version received")
                 ' The last argument matches the reply size CheckResponse parses. 136 bytes = 2
                 ' echo bytes + 66 parameters × 2 bytes + 2 last-user bytes.
                 Send6Bytes(137, 130, ID_1, ID_2, 0, 0, 4 * 34)
-            Case 3 ' read actual values
+            Case ePSt.CPsReceived ' read actual values
                 SetStatusText("TFM / TPM")
                 Send6Bytes(137, 131, ID_1, ID_2, 0, 0, 20)
-            Case 4 ' write modified parameters
+            Case ePSt.ApplyPressed ' write modified parameters
                 SetStatusText("apply pressed")
                 Dim i As Integer
                 Dim tbc_enum As IEnumerator
@@ -442,7 +442,7 @@ Partial Public Class fMain
                     f.Hide()
                     f.Close()
 
-                    nActProgState = 3 ' go next step and read actual values
+                    nActProgState = ePSt.CPsReceived ' go next step and read actual values
 
                     If opt00.Checked Or opt01.Checked Or opt03.Checked Then cmdAZ.Enabled = True
                     cmdServiceTimeReset.Enabled = True
@@ -454,23 +454,23 @@ Partial Public Class fMain
 
             ' The state is set to 3 right after sending, so the following tick polls live values
             ' whatever the command reply was.
-            Case 5 ' foring zeroing
+            Case ePSt.Zeroing ' foring zeroing
                 SetStatusText("zeroing pressed")
                 Send6Bytes(136, 128, ID_1, ID_2, 0, 1, 4)
-                nActProgState = 3 ' go on and read actual values
+                nActProgState = ePSt.CPsReceived ' go on and read actual values
 
 
-            Case 6 ' forcing
+            Case ePSt.ServiceTime ' forcing
 
 
                 SetStatusText("service time pressed")
                 Send6Bytes(136, 129, ID_1, ID_2, 0, 1, 4)
-                nActProgState = 3 ' go on and read actual values
+                nActProgState = ePSt.CPsReceived ' go on and read actual values
 
-            Case 7 ' clear eeprom
+            Case ePSt.ClearEEprom ' clear eeprom
                 SetStatusText("clear eeprom pressed")
                 Send6Bytes(136, 255, ID_1, ID_2, 0, 1, 4)
-                nActProgState = 3 ' go on and read actual values
+                nActProgState = ePSt.CPsReceived ' go on and read actual values
 
 
             Case Else
@@ -512,12 +512,12 @@ Partial Public Class fMain
         TextBox1.Text = ""
         t_Interval.Interval = 500
         ' A write from Apply ends here, so its wait form goes as well.
-        If nActProgState = 4 Then f.Close()
+        If nActProgState = ePSt.ApplyPressed Then f.Close()
 
 
         ' After a timeout the whole sequence restarts from the product-name request, so a
         ' reconnected device is checked again for product and version.
-        nActProgState = 0
+        nActProgState = ePSt.gerade_gestartet
         t_Interval.Enabled = True
 
     End Sub
@@ -613,19 +613,19 @@ Partial Public Class fMain
         f.ShowDialog()
         ' Zeroing is queued only when the dialog returns OK. The next interval tick sends it.
         If f.DialogResult = Windows.Forms.DialogResult.OK Then
-            nActProgState = 5
+            nActProgState = ePSt.Zeroing
         End If
     End Sub
 
 
     Private Sub cmdServiceTimeReset_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdServiceTimeReset.Click
 
-        nActProgState = 6
+        nActProgState = ePSt.ServiceTime
 
     End Sub
 
     Private Sub cmdEEPROM_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdEEPROM.Click
-        nActProgState = 7
+        nActProgState = ePSt.ClearEEprom
     End Sub
 
     Private Sub t_stop_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles t_stop.Tick
@@ -683,7 +683,7 @@ Partial Public Class fMain
             f.Show()
 
             ' Setting the state only queues the write. It starts on the next interval tick.
-            nActProgState = 4
+            nActProgState = ePSt.ApplyPressed
 
         End If
 
