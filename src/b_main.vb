@@ -65,7 +65,7 @@ Module b_main
     Public slanguage As String = ""
 
     Public rm As ResourceManager
-    Public rm1 As ResourceManager
+    Public rmPictures As ResourceManager
 
     Public StreamDebug As IO.StreamWriter
 

@@ -15,7 +15,7 @@ Partial Public Class fMain
 #Region "Main"
     '---------------------------------------------------------------------------------------------------------------------
     '
-    '   Form1.Load()
+    '   fMain.Load()
     '
     'Beschreibung:
     '   Ausführen von Programm-Initialisierungen
@@ -59,7 +59,7 @@ Partial Public Class fMain
         Dim myNfo As FileInfo
         Dim g As Graphics
         Dim nDpiX As Single
-        Dim s, startupPath As String
+        Dim s, myAdminFile As String
         Dim myTextBox As TextBox
 
         Dim lResult As Integer
@@ -76,7 +76,7 @@ Partial Public Class fMain
         SerialPort1.Encoding = New UnicodeEncoding()
 
         b_main.rm = New ResourceManager("IxnoVia.fMain", Assembly.GetExecutingAssembly())
-        b_main.rm1 = New ResourceManager("IxnoVia.Resources", Assembly.GetExecutingAssembly())
+        b_main.rmPictures = New ResourceManager("IxnoVia.Resources", Assembly.GetExecutingAssembly())
         ' txtOffset and cmdDummy are placed exactly over txtIn24 and cmdApply, so each pair
         ' occupies one spot on the form.
         txtOffset.Location = txtIn24.Location
@@ -123,12 +123,12 @@ Partial Public Class fMain
         End If
 
         ' set global Admin file variable
-        startupPath = Application.UserAppDataPath
-        If Not startupPath.EndsWith("\") Then startupPath &= "\"
-        startupPath &= "admin"
+        myAdminFile = Application.UserAppDataPath
+        If Not myAdminFile.EndsWith("\") Then myAdminFile &= "\"
+        myAdminFile &= "admin"
 
         ' check file
-        Dim myAdminNfo As FileInfo = New FileInfo(startupPath)
+        Dim myAdminNfo As FileInfo = New FileInfo(myAdminFile)
         If myAdminNfo.Exists Then
             ' With the admin file present the form is 1022 pixels wide. Otherwise it is 800 wide
             ' and centred by hand.
@@ -294,7 +294,7 @@ Partial Public Class fMain
         Next
 
         ' LED
-        PictureBox2.BackgroundImage = DirectCast(b_main.rm1.GetObject("AI"), Image)
+        PictureBox2.BackgroundImage = DirectCast(b_main.rmPictures.GetObject("AI"), Image)
 
         ' get desired port
         s = myIniBuffer.ToString
@@ -324,7 +324,7 @@ Partial Public Class fMain
 
     '---------------------------------------------------------------------------------------------------------------------
     '
-    '   Form1.FormClosing()
+    '   fMain.FormClosing()
     '
     'Beschreibung:
     '   Wird beim Schließen des Programmes ausgeführt
@@ -392,7 +392,7 @@ Partial Public Class fMain
 
     '---------------------------------------------------------------------------------------------------------------------
     '
-    '   Form1.SerialPort1_PinChanged()
+    '   fMain.SerialPort1_PinChanged()
     '
     'Beschreibung:
     '   Wird bei einem Handshaking-Pin-Wechsel ausgeführt
@@ -434,7 +434,7 @@ Partial Public Class fMain
 
     '---------------------------------------------------------------------------------------------------------------------
     '
-    '   Form1.SerialPort1_ErrorReceived()
+    '   fMain.SerialPort1_ErrorReceived()
     '
     'Beschreibung:
     '   Wird bei einer Übertragungs-Störung ausgeführt
@@ -498,7 +498,7 @@ Partial Public Class fMain
 
     '---------------------------------------------------------------------------------------------------------------------
     '
-    '   Form1.SerialPort1_DataReceived()
+    '   fMain.SerialPort1_DataReceived()
     '
     'Beschreibung:
     '   Wird bei einem Datenempfang ausgeführt
@@ -562,7 +562,7 @@ Partial Public Class fMain
 
     '---------------------------------------------------------------------------------------------------------------------
     '
-    '   Form1.Send6Bytes()
+    '   fMain.Send6Bytes()
     '
     'Beschreibung:
     '   Sendet die übergebenen bytes an die serielle Schnittstelle
@@ -639,7 +639,7 @@ Partial Public Class fMain
 #Region "Local Events"
     '---------------------------------------------------------------------------------------------------------------------
     '
-    '   Form1.SetTextBox()
+    '   fMain.SetTextBox()
     '
     'Beschreibung:
     '   Setzt das Text-Property und Tag-Property des übergebenen index der Textbox-Liste

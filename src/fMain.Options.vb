@@ -616,8 +616,8 @@ Partial Public Class fMain
         If opt00.Checked Or opt01.Checked Or opt02.Checked Or opt03.Checked Or opt04.Checked Then
             ' With fixed polarity, both outputs use the plus picture and the upper label
             ' positions. Only the mode (opt06) swaps the texts of Label47 and Label51.
-            PictureBox1.BackgroundImage = CType(rm1.GetObject("pic_plus"), System.Drawing.Image)
-            PictureBox4.BackgroundImage = CType(rm1.GetObject("pic_plus"), System.Drawing.Image)
+            PictureBox1.BackgroundImage = CType(rmPictures.GetObject("pic_plus"), System.Drawing.Image)
+            PictureBox4.BackgroundImage = CType(rmPictures.GetObject("pic_plus"), System.Drawing.Image)
 
             Label39.Location = New Point(561, 141)
             Label4.Location = New Point(561, 141)
@@ -639,13 +639,13 @@ Partial Public Class fMain
             If opt12.Checked Then
                 ' The open output (opt12 or opt13) moves Label39 and Label45 between the upper and
                 ' lower positions and swaps the texts of Label47 and Label50.
-                PictureBox1.BackgroundImage = CType(rm1.GetObject("pic_plus"), System.Drawing.Image)
+                PictureBox1.BackgroundImage = CType(rmPictures.GetObject("pic_plus"), System.Drawing.Image)
                 Label39.Location = New Point(561, 141)
                 Label45.Location = New Point(286, 35)
                 Label47.Text = Label56.Text
                 Label50.Text = Label53.Text
             Else
-                PictureBox1.BackgroundImage = CType(rm1.GetObject("pic_minus"), System.Drawing.Image)
+                PictureBox1.BackgroundImage = CType(rmPictures.GetObject("pic_minus"), System.Drawing.Image)
                 Label39.Location = New Point(561, 30)
                 Label45.Location = New Point(286, 136)
                 Label47.Text = Label53.Text
@@ -656,13 +656,13 @@ Partial Public Class fMain
             If opt14.Checked Then
                 ' The signal output (opt14 or opt15) does the same for PictureBox4, Label4,
                 ' Label46, Label51 and Label52.
-                PictureBox4.BackgroundImage = CType(rm1.GetObject("pic_plus"), System.Drawing.Image)
+                PictureBox4.BackgroundImage = CType(rmPictures.GetObject("pic_plus"), System.Drawing.Image)
                 Label4.Location = New Point(561, 141)
                 Label46.Location = New Point(286, 35)
                 Label51.Text = Label56.Text
                 Label52.Text = Label53.Text
             Else
-                PictureBox4.BackgroundImage = CType(rm1.GetObject("pic_minus"), System.Drawing.Image)
+                PictureBox4.BackgroundImage = CType(rmPictures.GetObject("pic_minus"), System.Drawing.Image)
                 Label4.Location = New Point(561, 30)
                 Label46.Location = New Point(286, 136)
                 Label51.Text = Label53.Text

@@ -10,7 +10,7 @@ Partial Public Class fMain
     Private Sub SaveParametersToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveParametersToolStripMenuItem.Click
         Dim retval As Int32
         Dim slastPath As String = ""
-        Dim numChars As Int32
+        Dim nHelp As Int32
         Dim returnedString As New StringBuilder()
 
         returnedString.Append(Convert.ToChar(" "), 255)
@@ -29,18 +29,18 @@ Partial Public Class fMain
             slastPath = My.Computer.FileSystem.SpecialDirectories.MyDocuments
         End If
 
-        numChars = 0
+        nHelp = 0
         Try
-            ' Text that is not a number, or lies outside the Int16 range, leaves numChars at 0, so
+            ' Text that is not a number, or lies outside the Int16 range, leaves nHelp at 0, so
             ' the save is skipped without a message.
-            numChars = Convert.ToInt16(txt26.Text)
+            nHelp = Convert.ToInt16(txt26.Text)
         Catch ex As Exception
         End Try
 
         ' Saving goes ahead only when the value from txt26 has a bit set in the low six bits
         ' (&H3F) and a bit set in bits 13–14 (&H6000). For example, &H2001 (8193) passes, while 1
         ' or &H2000 alone does not.
-        If Not ((numChars And &H3FI) = 0I) And Not ((numChars And &H6000I) = 0I) Then
+        If Not ((nHelp And &H3FI) = 0I) And Not ((nHelp And &H6000I) = 0I) Then
 
             ' A Windows Forms timer keeps ticking while a modal dialog is open, so both timers are
             ' stopped and pending serial input is dropped first.
@@ -121,7 +121,7 @@ Partial Public Class fMain
         Dim returnedString As New StringBuilder()
         Dim readString As String
         returnedString.Append(Convert.ToChar(" "), 255)
-        Dim readString2 As String
+        Dim PicVersionNr As String
         Dim readBuffer As String = returnedString.ToString()
         Dim VersionNr As String
         retval = GetPrivateProfileString("MAIN", "lastPath", "", readBuffer, readBuffer.Length, mySettingFile)
@@ -201,7 +201,7 @@ Partial Public Class fMain
 
             readBuffer = returnedString.ToString()
             retval = GetPrivateProfileString("MAIN", "PIC Version", "", readBuffer, readBuffer.Length, OFD.FileName)
-            readString2 = readBuffer.Substring(0, retval)
+            PicVersionNr = readBuffer.Substring(0, retval)
 
             If VersionNr.IndexOf(Convert.ToChar(".")) > 0 Then
                 ' For "12.3" this gives "12". Files are accepted when that part equals the running

@@ -9,7 +9,7 @@ Partial Public Class fMain
 #Region " serial port subs "
     Private Sub CheckResponse()
         Dim i As Integer
-        Dim [sByte] As System.Text.StringBuilder
+        Dim sbRXD As System.Text.StringBuilder
         Dim sep As String = Convert.ToChar(DateTimeFormatInfo.CurrentInfo.TimeSeparator)
 
 
@@ -17,13 +17,13 @@ Partial Public Class fMain
         ' reply is being parsed.
         t_TimeOut.Enabled = False
 
-        [sByte] = New System.Text.StringBuilder
+        sbRXD = New System.Text.StringBuilder
         ' RXD must hold at least ReceivedBytesThreshold bytes. sRXD is that many bytes as dotted
         ' decimals, for example "137.128.127.3.".
         For j As Integer = 0 To SerialPort1.ReceivedBytesThreshold - 1
-            [sByte].Append(RXD(j).ToString + ".")
+            sbRXD.Append(RXD(j).ToString + ".")
         Next
-        sRXD = [sByte].ToString()
+        sRXD = sbRXD.ToString()
 
         ' A reply must echo the two command bytes. On a mismatch the input is discarded and
         ' polling restarts without changing nActProgState, so the same request is sent again on
@@ -408,8 +408,8 @@ Partial Public Class fMain
                             Dim bytes As Byte()
 
                             bytes = System.Text.Encoding.ASCII.GetBytes(s)
-                            ByteLow = bytes(0)
-                            ByteHigh = bytes(1)
+                            ByteHigh = bytes(0)
+                            ByteLow = bytes(1)
 
                         Else ' Umwandlung / Typecast
                             If Convert.ToInt32(s) > 32767 Or Convert.ToInt32(s) < 0 Then
@@ -419,14 +419,14 @@ Partial Public Class fMain
                             ' CheckResponse reads back. For example, 300 is sent as 1 then 44.
                             ' Values must be 0 to 32767, and non-numeric text makes
                             ' Convert.ToInt32 throw.
-                            ByteLow = Convert.ToByte(Convert.ToInt32(s) \ 256)
-                            ByteHigh = Convert.ToByte(Convert.ToInt32(s) Mod 256)
+                            ByteHigh = Convert.ToByte(Convert.ToInt32(s) \ 256)
+                            ByteLow = Convert.ToByte(Convert.ToInt32(s) Mod 256)
                         End If
                         ' Only one dirty box is written per tick. The device's acknowledge (128
                         ' 128) comes back through CheckResponse, which restarts t_Interval, and
                         ' state 4 then finds the next dirty box. So the writes form a chain of
                         ' single request/reply pairs.
-                        Send6Bytes(128, Convert.ToByte(i + 128), ID_1, ID_2, ByteLow, ByteHigh, 4)
+                        Send6Bytes(128, Convert.ToByte(i + 128), ID_1, ID_2, ByteHigh, ByteLow, 4)
                         bPending = True
                         Exit While
                     End If
