@@ -7,7 +7,7 @@ Partial Public Class fMain
     ''' filtered at all.
     ''' </summary>
     Private Sub txtIn_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtIn00.KeyPress, txtIn01.KeyPress, txtIn02.KeyPress, txtIn03.KeyPress, txtIn04.KeyPress, txtIn05.KeyPress, txtIn06.KeyPress, txtIn07.KeyPress, txtIn08.KeyPress, txtIn09.KeyPress, txtIn10.KeyPress, txtIn11.KeyPress, txtIn12.KeyPress, txtIn13.KeyPress, txtIn14.KeyPress, txtIn18.KeyPress, txtIn19.KeyPress, txtIn20.KeyPress, txtIn21.KeyPress, txtIn22.KeyPress, txtIn23.KeyPress, txtIn24.KeyPress, txtIn25.KeyPress, txtIn26.KeyPress, txtIn27.KeyPress, txtIn28.KeyPress, txtIn29.KeyPress, txtIn30.KeyPress, txtIn31.KeyPress, txtIn32.KeyPress, txtIn33.KeyPress, txtIn34.KeyPress, txtIn35.KeyPress, txtIn36.KeyPress, txtIn42.KeyPress, txtIn43.KeyPress, txtIn44.KeyPress, txtIn45.KeyPress, txtIn46.KeyPress, txtIn47.KeyPress, txtIn48.KeyPress, txtIn49.KeyPress
-        Dim t As New TextBox
+        Dim t As TextBox
         Dim s As String
         Dim c As Char
 
@@ -15,7 +15,7 @@ Partial Public Class fMain
 
         ' The filter is chosen by the designer Name string, so a renamed box falls through every
         ' case and accepts any key.
-        s = t.Name.ToString
+        s = t.Name
         Select Case s
             Case "txtIn00", "txtIn01", "txtIn02"
                 c = e.KeyChar
@@ -80,7 +80,7 @@ Partial Public Class fMain
 
         t = CType(sender, TextBox)
         ' Only the box that got the key turns red. Other boxes keep their colour.
-        t.ForeColor = Drawing.Color.Red
+        t.ForeColor = DIRTYCOLOR
         cmdApply.Enabled = True
         cmdCancel.Enabled = True
         ' File load and save stay disabled while an edit is pending. This keeps a file operation

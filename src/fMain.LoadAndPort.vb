@@ -182,10 +182,10 @@ Partial Public Class fMain
             Case "en"
                 TSMILanguageEN_Click(Me, EventArgs.Empty)
             Case Else
-                Dim ci As New System.Globalization.CultureInfo("")
+                Dim ci As System.Globalization.CultureInfo
                 ci = System.Threading.Thread.CurrentThread.CurrentCulture
                 Dim sCurrentCICulture As String
-                sCurrentCICulture = ci.IetfLanguageTag.ToString.Substring(0, 2)
+                sCurrentCICulture = ci.IetfLanguageTag.Substring(0, 2)
                 Select Case sCurrentCICulture
                     Case "de"
                         TSMILanguageDE_Click(Me, EventArgs.Empty)

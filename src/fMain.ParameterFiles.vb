@@ -13,7 +13,7 @@ Partial Public Class fMain
         Dim nHelp As Int32
         Dim returnedString As New StringBuilder()
 
-        returnedString.Append(Convert.ToChar(" "), 255)
+        returnedString.Append(" "c, 255)
         Dim readString As String = returnedString.ToString()
 
         retval = GetPrivateProfileString("MAIN", "lastPath", "", readString, readString.Length, mySettingFile)
@@ -58,7 +58,7 @@ Partial Public Class fMain
             End Try
 
             'Defaultfilename (Date _ inputs  with .tmc-extension)
-            SFD.FileName = String.Concat(New String() {DateTime.Now.Year.ToString, DateTime.Now.Month.ToString("00"), DateTime.Now.Day.ToString("00 "), txtIn00.Text.TrimEnd(New Char() {Convert.ToChar(" ")}).TrimStart(New Char() {Convert.ToChar(" ")}), "_", txtIn01.Text.TrimEnd(New Char() {Convert.ToChar(" ")}).TrimStart(New Char() {Convert.ToChar(" ")}), "_", txtIn02.Text.TrimEnd(New Char() {Convert.ToChar(" ")}).TrimStart(New Char() {Convert.ToChar(" ")})})
+            SFD.FileName = String.Concat(New String() {DateTime.Now.Year.ToString, DateTime.Now.Month.ToString("00"), DateTime.Now.Day.ToString("00 "), txtIn00.Text.TrimEnd(New Char() {" "c}).TrimStart(New Char() {" "c}), "_", txtIn01.Text.TrimEnd(New Char() {" "c}).TrimStart(New Char() {" "c}), "_", txtIn02.Text.TrimEnd(New Char() {" "c}).TrimStart(New Char() {" "c})})
             SFD.CheckPathExists = True
             SFD.ValidateNames = True
             SFD.ShowHelp = True
@@ -120,7 +120,7 @@ Partial Public Class fMain
         Dim slastPath As String = ""
         Dim returnedString As New StringBuilder()
         Dim readString As String
-        returnedString.Append(Convert.ToChar(" "), 255)
+        returnedString.Append(" "c, 255)
         Dim PicVersionNr As String
         Dim readBuffer As String = returnedString.ToString()
         Dim VersionNr As String
@@ -189,7 +189,7 @@ Partial Public Class fMain
             End If
 
             ' Rejects a version with no dot, or with a dot as its first character.
-            If VersionNr.IndexOf(Convert.ToChar(".")) < 1 Then
+            If VersionNr.IndexOf("."c) < 1 Then
                 Select Case slanguage
                     Case "de"
                         MessageBox.Show("Falsche Versionsnummer in der Datei: " & VersionNr & Environment.NewLine & Environment.NewLine & "Diese Datei kann nicht geladen werden.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -203,10 +203,10 @@ Partial Public Class fMain
             retval = GetPrivateProfileString("MAIN", "PIC Version", "", readBuffer, readBuffer.Length, OFD.FileName)
             PicVersionNr = readBuffer.Substring(0, retval)
 
-            If VersionNr.IndexOf(Convert.ToChar(".")) > 0 Then
+            If VersionNr.IndexOf("."c) > 0 Then
                 ' For "12.3" this gives "12". Files are accepted when that part equals the running
                 ' Major version, whatever the Minor is.
-                Dim aPart As String = VersionNr.Substring(0, VersionNr.IndexOf(Convert.ToChar(".")))
+                Dim aPart As String = VersionNr.Substring(0, VersionNr.IndexOf("."c))
                 Select Case aPart
                     Case My.Application.Info.Version.Major.ToString
                     Case Else
@@ -269,7 +269,7 @@ Close_and_exit:
     End Sub
 
     Private Sub txtIn00_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtIn02.Click, txtIn01.Click, txtIn00.Click, txtIn06.Click, txtIn03.Click, txtIn12.Click, txtIn08.Click, txtIn07.Click, txtIn05.Click, txtIn09.Click, txtIn04.Click, txtIn14.Click, txtIn13.Click, txtIn11.Click, txtIn10.Click, txtIn21.Click, txtIn24.Click, txtIn18.Click, txtIn23.Click, txtIn22.Click, txtIn26.Click, txtIn25.Click, txtIn20.Click, txtIn19.Click, txtIn28.Click, txtIn27.Click, txtIn36.Click, txtIn32.Click, txtIn31.Click, txtIn35.Click, txtIn30.Click, txtIn34.Click, txtIn33.Click, txtIn29.Click, txtIn42.Click, txtIn43.Click, txtIn47.Click, txtIn46.Click, txtIn45.Click, txtIn44.Click, txtIn49.Click, txtIn48.Click, txtOffset.Click
-        Dim aTextbox As New TextBox
+        Dim aTextbox As TextBox
         aTextbox = CType(sender, TextBox)
         ' A length of 255 selects the whole text only while it is no longer than 255 characters.
         aTextbox.SelectionStart = 0
@@ -277,7 +277,7 @@ Close_and_exit:
     End Sub
 
     Private Sub txtIn_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtIn02.GotFocus, txtIn01.GotFocus, txtIn00.GotFocus, txtIn06.GotFocus, txtIn03.GotFocus, txtIn12.GotFocus, txtIn08.GotFocus, txtIn07.GotFocus, txtIn05.GotFocus, txtIn09.GotFocus, txtIn04.GotFocus, txtIn14.GotFocus, txtIn13.GotFocus, txtIn11.GotFocus, txtIn10.GotFocus, txtIn21.GotFocus, txtIn24.GotFocus, txtIn18.GotFocus, txtIn23.GotFocus, txtIn22.GotFocus, txtIn26.GotFocus, txtIn25.GotFocus, txtIn20.GotFocus, txtIn19.GotFocus, txtIn28.GotFocus, txtIn27.GotFocus, txtIn36.GotFocus, txtIn32.GotFocus, txtIn31.GotFocus, txtIn35.GotFocus, txtIn30.GotFocus, txtIn34.GotFocus, txtIn33.GotFocus, txtIn29.GotFocus, txtIn42.GotFocus, txtIn43.GotFocus, txtIn47.GotFocus, txtIn46.GotFocus, txtIn45.GotFocus, txtIn44.GotFocus, txtIn49.GotFocus, txtIn48.GotFocus
-        Dim aTextbox As New TextBox
+        Dim aTextbox As TextBox
         aTextbox = CType(sender, TextBox)
         aTextbox.SelectionStart = 0
         aTextbox.SelectionLength = 255

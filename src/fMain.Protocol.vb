@@ -10,7 +10,6 @@ Partial Public Class fMain
     Private Sub CheckResponse()
         Dim i As Integer
         Dim sbRXD As System.Text.StringBuilder
-        Dim sep As String = Convert.ToChar(DateTimeFormatInfo.CurrentInfo.TimeSeparator)
 
 
         ' The timeout is stopped first so it cannot reset the state and text boxes while this
@@ -166,12 +165,11 @@ Partial Public Class fMain
                         nActProgState = ePSt.VersionReceived
                         TextBox1.Text = sRXD
 
-                        ' i is still 0 in this branch, so this reads bytes 2 and 3 as major.minor.
-                        txtIn43.Text = (RXD(i * 2 + 2)).ToString + "." + (RXD(i * 2 + 3)).ToString
+                        txtIn43.Text = RXD(2).ToString + "." + RXD(3).ToString
                         txtIn43.BackColor = SystemColors.Control
 
                         ' test major number
-                        If (RXD(i * 2 + 2) <> My.Application.Info.Version.Major) Then
+                        If (RXD(2) <> My.Application.Info.Version.Major) Then
                             Me.TopMost = True
                             Select Case slanguage
                                 Case "de"
@@ -568,7 +566,6 @@ Partial Public Class fMain
 
     Private Sub cmdStart_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdStart.Click
         Static bStart As Boolean
-        Dim ex As Exception
 
         If bStart = False Then
             bStart = True
@@ -583,7 +580,7 @@ Partial Public Class fMain
                 SerialPort1.Open()
                 SerialPort1.DiscardInBuffer()
                 SerialPort1.DiscardOutBuffer()
-            Catch ex
+            Catch ex As Exception
                 Me.TopMost = True
                 MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Me.TopMost = False
