@@ -1,8 +1,8 @@
 Imports System.Threading
 
 ''' <summary>
-''' The serial link with the device stand-in: J2 change comport, J3 connect, J4 live values,
-''' J5 apply, J7 device commands, J11 timeout, J12 start/stop, J15 debug and user-ID files.
+''' The serial link with the device stand-in: change comport, connect, live values, apply,
+''' device commands, timeout, start/stop, and the debug and user-ID files.
 ''' </summary>
 Public Class DeviceTests
 

@@ -1,8 +1,7 @@
 Imports System.Reflection
 
 ''' <summary>
-''' The registers shown in the user's fields (J3 display), Cancel (J5), the options (J6) and the
-''' parameter files (J8).
+''' The registers shown in the user's fields, Cancel, the options and the parameter files.
 ''' </summary>
 Public Class FieldsTests
 

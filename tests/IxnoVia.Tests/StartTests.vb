@@ -1,4 +1,4 @@
-''' <summary>J1 start, J9 language, J10 flow unit, J13 tab guard, J14 end, J15 admin and eeprom.</summary>
+''' <summary>Start, language, flow unit, tab guard, end, and the admin and eeprom files.</summary>
 Public Class StartTests
 
     <Fact>
