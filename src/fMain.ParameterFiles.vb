@@ -268,7 +268,7 @@ Close_and_exit:
         Me.Close()
     End Sub
 
-    Private Sub txtIn00_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtIn02.Click, txtIn01.Click, txtIn00.Click, txtIn06.Click, txtIn03.Click, txtIn12.Click, txtIn08.Click, txtIn07.Click, txtIn05.Click, txtIn09.Click, txtIn04.Click, txtIn14.Click, txtIn13.Click, txtIn11.Click, txtIn10.Click, txtIn21.Click, txtIn24.Click, txtIn18.Click, txtIn23.Click, txtIn22.Click, txtIn26.Click, txtIn25.Click, txtIn20.Click, txtIn19.Click, txtIn28.Click, txtIn27.Click, txtIn36.Click, txtIn32.Click, txtIn31.Click, txtIn35.Click, txtIn30.Click, txtIn34.Click, txtIn33.Click, txtIn29.Click, txtIn42.Click, txtIn43.Click, txtIn47.Click, txtIn46.Click, txtIn45.Click, txtIn44.Click, txtIn49.Click, txtIn48.Click, txtOffset.Click
+    Private Sub txtIn_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtIn02.Click, txtIn01.Click, txtIn00.Click, txtIn06.Click, txtIn03.Click, txtIn12.Click, txtIn08.Click, txtIn07.Click, txtIn05.Click, txtIn09.Click, txtIn04.Click, txtIn14.Click, txtIn13.Click, txtIn11.Click, txtIn10.Click, txtIn21.Click, txtIn24.Click, txtIn18.Click, txtIn23.Click, txtIn22.Click, txtIn26.Click, txtIn25.Click, txtIn20.Click, txtIn19.Click, txtIn28.Click, txtIn27.Click, txtIn36.Click, txtIn32.Click, txtIn31.Click, txtIn35.Click, txtIn30.Click, txtIn34.Click, txtIn33.Click, txtIn29.Click, txtIn42.Click, txtIn43.Click, txtIn47.Click, txtIn46.Click, txtIn45.Click, txtIn44.Click, txtIn49.Click, txtIn48.Click, txtOffset.Click
         Dim aTextbox As TextBox
         aTextbox = CType(sender, TextBox)
         ' A length of 255 selects the whole text only while it is no longer than 255 characters.
