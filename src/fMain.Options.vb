@@ -8,7 +8,7 @@ Partial Public Class fMain
 
     Private Sub opt_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opt05.CheckedChanged, opt04.CheckedChanged, opt03.CheckedChanged, opt02.CheckedChanged, opt01.CheckedChanged, opt00.CheckedChanged, opt06.CheckedChanged, opt07.CheckedChanged, opt08.CheckedChanged, opt09.CheckedChanged, opt11.CheckedChanged, opt10.CheckedChanged, opt14.CheckedChanged, opt15.CheckedChanged, opt12.CheckedChanged, opt13.CheckedChanged
         Dim opt As RadioButton
-        Dim btempReg As Integer
+        Dim nTempReg As Integer
         Dim nHelp As Integer
 
         'T-Box handling
@@ -164,65 +164,65 @@ Partial Public Class fMain
                 ' txt48 holds the second register. Bits 0..8, 10, 11 and 13 come from
                 ' chk01..chk12. Bit 12 is set for unipolar and cleared for bipolar, and bit 9 is
                 ' set when control is off.
-                btempReg = Convert.ToInt32(txt48.Text)
+                nTempReg = Convert.ToInt32(txt48.Text)
 
                 Select Case opt.Name
                     Case "opt08"
                         If opt.Checked Then
                             'Unipolar
-                            Call SET_BIT(btempReg, 12)
+                            Call SET_BIT(nTempReg, 12)
                         End If
                     Case "opt09"
                         If opt.Checked Then
                             'Bipolar
-                            Call CLEAR_BIT(btempReg, 12)
+                            Call CLEAR_BIT(nTempReg, 12)
                         End If
                     Case "opt10"
                         'Kontrolle aus
                         If opt.Checked Then
-                            Call SET_BIT(btempReg, 9)
+                            Call SET_BIT(nTempReg, 9)
                         End If
                     Case "opt11"
                         'Kontrolle an
                         If opt.Checked Then
-                            Call CLEAR_BIT(btempReg, 9)
+                            Call CLEAR_BIT(nTempReg, 9)
                         End If
                     Case Else
                         Debugger.Break()
                 End Select
                 'Write Bit into TextBox
-                txt48.Text = btempReg.ToString
+                txt48.Text = nTempReg.ToString
                 txt_KeyPress(txt48, Nothing)
 
                 '******* Output -> EEV *****************************************
             Case "opt12", "opt13", "opt14", "opt15"
                 'EEV oeffnenn
-                btempReg = Convert.ToInt32(txt26.Text)
+                nTempReg = Convert.ToInt32(txt26.Text)
 
                 Select Case opt.Name
                     Case "opt12"
                         If opt.Checked Then
                             ' Each radio pair maps to one bit. opt12 sets bit 10 and opt13 clears
                             ' it, while opt14 sets bit 11 and opt15 clears it.
-                            Call SET_BIT(btempReg, 10)
+                            Call SET_BIT(nTempReg, 10)
                         End If
                     Case "opt13"
                         If opt.Checked Then
-                            Call CLEAR_BIT(btempReg, 10)
+                            Call CLEAR_BIT(nTempReg, 10)
                         End If
                     Case "opt14"
                         If opt.Checked Then
-                            Call SET_BIT(btempReg, 11)
+                            Call SET_BIT(nTempReg, 11)
                         End If
                     Case "opt15"
                         If opt.Checked Then
-                            Call CLEAR_BIT(btempReg, 11)
+                            Call CLEAR_BIT(nTempReg, 11)
                         End If
                     Case Else
                         Debugger.Break()
                 End Select
 
-                txt26.Text = btempReg.ToString
+                txt26.Text = nTempReg.ToString
                 txt_KeyPress(txt26, Nothing)
 
             Case Else
@@ -234,7 +234,7 @@ Partial Public Class fMain
     Private Sub chk_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
     chk01.CheckStateChanged, chk04.CheckStateChanged, chk03.CheckStateChanged, chk02.CheckStateChanged, chk08.CheckStateChanged, chk12.CheckStateChanged, chk11.CheckStateChanged, chk07.CheckStateChanged, chk10.CheckStateChanged, chk06.CheckStateChanged, chk09.CheckStateChanged, chk05.CheckStateChanged, chk13.CheckStateChanged
         Dim chk As CheckBox
-        Dim btempReg As Integer
+        Dim nTempReg As Integer
 
         ' DI2 and DI3 are enabled and the schema redrawn before the pStart check, so the labels
         ' follow the check boxes while the form loads too.
@@ -260,80 +260,80 @@ Partial Public Class fMain
             ' Unlike the radio buttons, each check box sets or clears its bit on every state
             ' change, because a single box owns its bit outright.
             Case "chk01", "chk02", "chk03", "chk04", "chk05", "chk06", "chk07", "chk08", "chk09", "chk10", "chk11", "chk12"
-                btempReg = Convert.ToInt32(txt48.Text)
+                nTempReg = Convert.ToInt32(txt48.Text)
 
                 Select Case chk.Name
                     Case "chk01"
                         If chk.CheckState = CheckState.Checked Then
-                            Call SET_BIT(btempReg, 11)
+                            Call SET_BIT(nTempReg, 11)
                         Else
-                            Call CLEAR_BIT(btempReg, 11)
+                            Call CLEAR_BIT(nTempReg, 11)
                         End If
                     Case "chk02"
                         If chk.CheckState = CheckState.Checked Then
-                            Call SET_BIT(btempReg, 13)
+                            Call SET_BIT(nTempReg, 13)
                         Else
-                            Call CLEAR_BIT(btempReg, 13)
+                            Call CLEAR_BIT(nTempReg, 13)
                         End If
                     Case "chk03"
                         If chk.CheckState = CheckState.Checked Then
-                            Call SET_BIT(btempReg, 8)
+                            Call SET_BIT(nTempReg, 8)
                         Else
-                            Call CLEAR_BIT(btempReg, 8)
+                            Call CLEAR_BIT(nTempReg, 8)
                         End If
                     Case "chk04"
                         If chk.CheckState = CheckState.Checked Then
-                            Call SET_BIT(btempReg, 10)
+                            Call SET_BIT(nTempReg, 10)
                         Else
-                            Call CLEAR_BIT(btempReg, 10)
+                            Call CLEAR_BIT(nTempReg, 10)
                         End If
                     Case "chk05"
                         If chk.CheckState = CheckState.Checked Then
-                            Call SET_BIT(btempReg, 4)
+                            Call SET_BIT(nTempReg, 4)
                         Else
-                            Call CLEAR_BIT(btempReg, 4)
+                            Call CLEAR_BIT(nTempReg, 4)
                         End If
                     Case "chk06"
                         If chk.CheckState = CheckState.Checked Then
-                            Call SET_BIT(btempReg, 5)
+                            Call SET_BIT(nTempReg, 5)
                         Else
-                            Call CLEAR_BIT(btempReg, 5)
+                            Call CLEAR_BIT(nTempReg, 5)
                         End If
                     Case "chk07"
                         If chk.CheckState = CheckState.Checked Then
-                            Call SET_BIT(btempReg, 6)
+                            Call SET_BIT(nTempReg, 6)
                         Else
-                            Call CLEAR_BIT(btempReg, 6)
+                            Call CLEAR_BIT(nTempReg, 6)
                         End If
                     Case "chk08"
                         If chk.CheckState = CheckState.Checked Then
-                            Call SET_BIT(btempReg, 7)
+                            Call SET_BIT(nTempReg, 7)
                         Else
-                            Call CLEAR_BIT(btempReg, 7)
+                            Call CLEAR_BIT(nTempReg, 7)
                         End If
                     Case "chk09"
                         If chk.CheckState = CheckState.Checked Then
-                            Call SET_BIT(btempReg, 0)
+                            Call SET_BIT(nTempReg, 0)
                         Else
-                            Call CLEAR_BIT(btempReg, 0)
+                            Call CLEAR_BIT(nTempReg, 0)
                         End If
                     Case "chk10"
                         If chk.CheckState = CheckState.Checked Then
-                            Call SET_BIT(btempReg, 1)
+                            Call SET_BIT(nTempReg, 1)
                         Else
-                            Call CLEAR_BIT(btempReg, 1)
+                            Call CLEAR_BIT(nTempReg, 1)
                         End If
                     Case "chk11"
                         If chk.CheckState = CheckState.Checked Then
-                            Call SET_BIT(btempReg, 2)
+                            Call SET_BIT(nTempReg, 2)
                         Else
-                            Call CLEAR_BIT(btempReg, 2)
+                            Call CLEAR_BIT(nTempReg, 2)
                         End If
                     Case "chk12"
                         If chk.CheckState = CheckState.Checked Then
-                            Call SET_BIT(btempReg, 3)
+                            Call SET_BIT(nTempReg, 3)
                         Else
-                            Call CLEAR_BIT(btempReg, 3)
+                            Call CLEAR_BIT(nTempReg, 3)
                         End If
                     Case Else
                         Debugger.Break()
@@ -341,19 +341,19 @@ Partial Public Class fMain
                 End Select
 
                 'Write Bit into TextBox
-                txt48.Text = btempReg.ToString
+                txt48.Text = nTempReg.ToString
                 txt_KeyPress(txt48, Nothing)
 
             Case "chk13"
                 '** Atex Ausgang U2 anschalten
-                btempReg = Convert.ToInt32(txt26.Text)
+                nTempReg = Convert.ToInt32(txt26.Text)
 
                 If chk.CheckState = CheckState.Checked Then
-                    Call SET_BIT(btempReg, 12)
+                    Call SET_BIT(nTempReg, 12)
                 Else
-                    Call CLEAR_BIT(btempReg, 12)
+                    Call CLEAR_BIT(nTempReg, 12)
                 End If
-                txt26.Text = btempReg.ToString
+                txt26.Text = nTempReg.ToString
                 txt_KeyPress(txt26, Nothing)
 
             Case Else
