@@ -501,8 +501,8 @@ Partial Public Class fMain
             txtBox.Tag = ""
         Next
 
-        ' nActProgState 0 together with t_Interval restarts the device communication from its first
-        ' state.
+        ' nActProgState gerade_gestartet together with t_Interval restarts the device communication
+        ' from its first state.
         nActProgState = ePSt.gerade_gestartet
         t_Interval.Enabled = True
 

@@ -422,7 +422,7 @@ Partial Public Class fMain
                         End If
                         ' Only one dirty box is written per tick. The device's acknowledge (128
                         ' 128) comes back through CheckResponse, which restarts t_Interval, and
-                        ' state 4 then finds the next dirty box. So the writes form a chain of
+                        ' ApplyPressed then finds the next dirty box. So the writes form a chain of
                         ' single request/reply pairs.
                         Send6Bytes(128, Convert.ToByte(i + 128), ID_1, ID_2, ByteHigh, ByteLow, 4)
                         bPending = True
@@ -450,8 +450,8 @@ Partial Public Class fMain
 
                 End If
 
-            ' The state is set to 3 right after sending, so the following tick polls live values
-            ' whatever the command reply was.
+            ' The state is set to CPsReceived right after sending, so the following tick polls live
+            ' values whatever the command reply was.
             Case ePSt.Zeroing ' foring zeroing
                 SetStatusText("zeroing pressed")
                 Send6Bytes(136, 128, ID_1, ID_2, 0, 1, 4)
